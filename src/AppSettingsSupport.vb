@@ -75,6 +75,7 @@ Module AppSettingsSupport
     Friend Sub GetAppSettings()
 
         Try
+            Dim SettingCount As Integer = AppConfig.Settings.Count
             QRZ_URL = GetAppSetting("QRZ_URL", "https://www.qrz.com/db/")
             QRZ_XMLData_URL = GetAppSetting("QRZ_XMLData_URL", "https://xmldata.qrz.com/xml/current/")
             QRZ_Username = GetAppSetting("QRZ_Username", "Your QRZ.Com Username")
@@ -88,8 +89,9 @@ Module AppSettingsSupport
             DatabasePath = GetAppSetting("DatabasePath", "Your Database Path")
 
             ' Modified mode writes only what changed, which on first run means the defaults just
-            ' added, so the file fills with placeholder values.
-            AppConfigFile.Save(ConfigurationSaveMode.Modified)
+            ' added, so the file fills with placeholder values. With nothing added the file is left
+            ' alone, since Mono would write a bare configuration, dropping every setting.
+            If AppConfig.Settings.Count > SettingCount Then AppConfigFile.Save(ConfigurationSaveMode.Modified)
 
         Catch ex As Exception
             MessageBox.Show("Error " & ex.StackTrace.Trim() & vbCrLf & ex.Message)

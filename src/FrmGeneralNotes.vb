@@ -176,6 +176,8 @@ Public Class FrmGeneralNotes
     End Sub
 
     Private Sub FrmGeneralNotes_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown
+        ' Runs once, as on .NET: Mono raises Shown again from the Show() below.
+        RemoveHandler MyBase.Shown, AddressOf FrmGeneralNotes_Shown
         Try
             Me.Hide()
             RefreshData()
@@ -201,7 +203,7 @@ Public Class FrmGeneralNotes
             ' Closing is refused outside View mode, and window settings are saved only when the
             ' close goes ahead.
             If ActiveMode <> "View" Then
-                MsgBox("Please Save or Cancel your changes before closing this form.", MsgBoxStyle.Information, Caption:=" Active Edit")
+                MsgBox("Please Save or Cancel your changes before closing this form.", MsgBoxStyle.Information, Title:=" Active Edit")
                 e.Cancel = True
             Else
                 SaveAppSettings(Me.Name)
@@ -305,7 +307,7 @@ Public Class FrmGeneralNotes
                 If ActiveMode <> "New" Then
                     ' In New mode the date and time of the note being added are kept, but subject
                     ' and details are still replaced by the selected row.
-                    dtpNoteDate.Text = ReplaceNull(myCell("NoteDate").Value, "")
+                    dtpNoteDate.Value = ReplaceNull(myCell("NoteDate").Value, Now.ToString)
                     dtpNoteTime.Text = ReplaceNull(myCell("NoteTime").Value, "")
                 End If
                 txtSubject.Text = ReplaceNull(myCell("Subject").Value, "")
@@ -444,7 +446,7 @@ Public Class FrmGeneralNotes
             Else
                 MsgBox("Notes missing." & ControlChars.CrLf & ControlChars.CrLf &
                        "A Subject or Details must be entered before Save can occur.", MsgBoxStyle.Exclamation,
-                       Caption:=" Unable to Save")
+                       Title:=" Unable to Save")
             End If
         Catch ex As Exception
         End Try
@@ -463,7 +465,7 @@ Public Class FrmGeneralNotes
                     If MsgBox("General note entry " & subject & ControlChars.CrLf &
                               "made on " & noteDate & " " & noteTime & " will be deleted." &
                               ControlChars.CrLf & ControlChars.CrLf & "Do you want to proceed?",
-                              MsgBoxStyle.Question + MsgBoxStyle.YesNo, Caption:=" Confirm Delete") = vbYes Then
+                              MsgBoxStyle.Question + MsgBoxStyle.YesNo, Title:=" Confirm Delete") = vbYes Then
                         Server.DeleteGeneralNoteByPkID(theID)
                         ' Rowcount query already in RefreshData...
                         RefreshData()

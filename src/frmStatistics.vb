@@ -44,7 +44,7 @@ Public Class FrmStatistics
             ' Scaled stretches the background picture to fill the chart area at any window size.
             Me.Chart1.ChartAreas(0).BackImageWrapMode = DataVisualization.Charting.ChartImageWrapMode.Scaled
             Me.Chart1.Series(0).IsVisibleInLegend = False
-            ' Changing a picker's text can raise TextChanged, which runs the statistics queries.
+            ' Changing a picker's text can raise ValueChanged, which runs the statistics queries.
             ' Server is already set above, and ChartButton is still Nothing, so only the label is
             ' filled.
             Me.dtpFromDate.Text = "03/01/1958"
@@ -98,6 +98,8 @@ Public Class FrmStatistics
     End Sub
 
     Private Sub FrmStatistics_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
+        ' Runs once, as on .NET: Mono raises Shown again from the Show() below.
+        RemoveHandler MyBase.Shown, AddressOf FrmStatistics_Shown
         Try
             ' Hidden so the jump to the saved position and size is not seen.
             Me.Hide()
@@ -110,7 +112,7 @@ Public Class FrmStatistics
 
             ' Ensure initial size
             FrmStatistics_Resize(Nothing, Nothing)
-            ' Each assignment raises TextChanged, which reruns all the summary queries and redraws
+            ' Each assignment raises ValueChanged, which reruns all the summary queries and redraws
             ' any selected chart. Setting From then To means the queries run twice.
             Me.dtpFromDate.Text = Me.Server.GetFirstContactDate
             Me.DtpToDate.Text = Me.Server.GetLatestContactDate
@@ -555,7 +557,7 @@ Public Class FrmStatistics
     ''' Handles both pickers. Every change reruns the five summary queries plus the current chart's
     ''' query. Nothing checks that From is on or before To.
     ''' </summary>
-    Private Sub DtpFromDate_TextChanged(sender As Object, e As EventArgs) Handles dtpFromDate.TextChanged, DtpToDate.TextChanged
+    Private Sub DtpFromDate_TextChanged(sender As Object, e As EventArgs) Handles dtpFromDate.ValueChanged, DtpToDate.ValueChanged
         Me.LblStatistics.Text = GetStaticsText()
         ShowChart(Me.ChartButton)
     End Sub
