@@ -10,7 +10,6 @@ Namespace System.Windows.Forms.DataVisualization.Charting
     End Enum
 
     Public Enum GradientStyle
-        None
         TopBottom
     End Enum
 
