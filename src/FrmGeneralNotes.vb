@@ -583,7 +583,12 @@ Public Class FrmGeneralNotes
     End Sub
 
     Private Sub TxtNote_LinkClicked(sender As Object, e As LinkClickedEventArgs) Handles txtNote.LinkClicked
-        System.Diagnostics.Process.Start(e.LinkText)
+        ' Mono cannot start a link by itself, so there the desktop's xdg-open opens it.
+        If Type.GetType("Mono.Runtime") Is Nothing Then
+            System.Diagnostics.Process.Start(e.LinkText)
+        Else
+            System.Diagnostics.Process.Start("xdg-open", e.LinkText)
+        End If
     End Sub
 
     Private Sub LblFontColour_Click(sender As Object, e As EventArgs) Handles lblFontColour.Click
