@@ -36,6 +36,7 @@ Public Class RichTextBoxEx
             Dim LineEnd As Integer = LineStart
             Dim BreakAfterSpace As Integer = -1
             Dim LineWidth As Single = 0
+            Dim CharWidths As New List(Of Single)
             Do While LineEnd < charTo
                 Dim Character As Char = Characters(LineEnd)
                 If Character = vbLf Then
@@ -48,6 +49,7 @@ Public Class RichTextBoxEx
                     Exit Do
                 End If
                 LineWidth += CharWidth
+                CharWidths.Add(CharWidth)
                 LineEnd += 1
                 If Character = " "c Then BreakAfterSpace = LineEnd
             Loop
@@ -68,8 +70,8 @@ Public Class RichTextBoxEx
                         Using Brush As New SolidBrush(CharColours(Index))
                             g.DrawString(Characters(Index), CharFonts(Index), Brush, X, LineTop + Ascent - FontAscent(g, CharFonts(Index)), Layout)
                         End Using
+                        X += CharWidths(Index - LineStart)
                     End If
-                    X += CharacterWidth(g, Characters(Index), CharFonts(Index), Layout)
                 Next
             End If
 
