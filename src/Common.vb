@@ -159,11 +159,12 @@ Module Common
 
         Try
             Dim border As Single = 3
-            Dim pn As New Pen(Color.OrangeRed, border)
-            ' A 3-pixel pen is centred on its path, so the offset of 1.5 and the size reduced by 3
-            ' keep the stroke inside the panel. A 108x33 panel gets a 105x30 rectangle at
-            ' (1.5,1.5).
-            e.Graphics.DrawRectangle(pn, (border / 2), (border / 2), sender.width - border, sender.height - border)
+            Using pn As New Pen(Color.OrangeRed, border)
+                ' A 3-pixel pen is centred on its path, so the offset of 1.5 and the size reduced by 3
+                ' keep the stroke inside the panel. A 108x33 panel gets a 105x30 rectangle at
+                ' (1.5,1.5).
+                e.Graphics.DrawRectangle(pn, (border / 2), (border / 2), sender.width - border, sender.height - border)
+            End Using
 
         Catch ex As Exception
 
@@ -188,11 +189,11 @@ Module Common
 
                     s = dc.ColumnName
 
-                    HasDelimiter = s.Contains(DelimiterCharacter)
+                    HasDelimiter = s.Contains(DelimiterCharacter) Or s.Contains(vbCr) Or s.Contains(vbLf)
 
                     ' A field is quoted when QuotedFields is set or when it contains the
-                    ' delimiter, and embedded quotes are then doubled. For example, He said "hi"
-                    ' becomes "He said ""hi""".
+                    ' delimiter or a line break, and embedded quotes are then doubled. For
+                    ' example, He said "hi" becomes "He said ""hi""".
                     If (QuotedFields Or HasDelimiter) Then
                         s = s.Replace("""", """""")
                         SqadDelimiter = """"
@@ -205,8 +206,8 @@ Module Common
                 Next
 
                 ' Removes one character, the trailing delimiter when it is a single character. A
-                ' table with no columns makes this throw, and the exception is swallowed, so no
-                ' file is written.
+                ' table with no columns makes this throw, so no file is written and the message
+                ' below is shown.
                 sb.Remove(sb.Length - 1, 1)
                 sb.AppendLine()
             End If
@@ -216,7 +217,7 @@ Module Common
 
                     s = dr(dc.ColumnName).ToString()
 
-                    HasDelimiter = s.Contains(DelimiterCharacter)
+                    HasDelimiter = s.Contains(DelimiterCharacter) Or s.Contains(vbCr) Or s.Contains(vbLf)
 
                     If (QuotedFields Or HasDelimiter) Then
                         s = s.Replace("""", """""")
@@ -245,7 +246,7 @@ Module Common
             End If
 
         Catch ex As Exception
-
+            MsgBox("Data could not be exported to" & vbCrLf & Filename & vbCrLf & vbCrLf & ex.Message, MsgBoxStyle.Exclamation, " Export to file")
         End Try
 
     End Sub
@@ -285,8 +286,9 @@ Module Common
             theta = lon1 - lon2
             ' Spherical law of cosines gives the central angle in degrees; times 60 gives nautical
             ' miles, and times 1.1515 gives statute miles. One degree of latitude is 60 * 1.1515 =
-            ' 69.09 miles, or 111.19 km.
-            Distance = Rad2Deg(Math.Acos(Math.Sin(Deg2Rad(lat1)) * Math.Sin(Deg2Rad(lat2)) + Math.Cos(Deg2Rad(lat1)) * Math.Cos(Deg2Rad(lat2)) * Math.Cos(Deg2Rad(theta)))) * 60 * 1.1515
+            ' 69.09 miles, or 111.19 km. Rounding can push the cosine just above 1 for the same
+            ' point, where Acos would give NaN, so it is held at 1.
+            Distance = Rad2Deg(Math.Acos(Math.Min(1.0, Math.Sin(Deg2Rad(lat1)) * Math.Sin(Deg2Rad(lat2)) + Math.Cos(Deg2Rad(lat1)) * Math.Cos(Deg2Rad(lat2)) * Math.Cos(Deg2Rad(theta))))) * 60 * 1.1515
 
             ' Any unit other than K or N leaves the result in statute miles. Any exception returns
             ' 0.
@@ -334,15 +336,17 @@ Module Common
 
         Try
             Dim MapUrl As String = AppSettingsSupport.GoogleMaps_URL & "search/" & sAddress
+            Dim MapPage As String
             Dim imbedLatLonStart As Integer
 
             Using wc As New WebClient
 
-                sLatLon = wc.DownloadString(MapUrl)
+                MapPage = wc.DownloadString(MapUrl)
 
             End Using
 
-            imbedLatLonStart = sLatLon.IndexOf("center=")
+            ' A page without the marker leaves the result empty.
+            imbedLatLonStart = MapPage.IndexOf("center=")
 
             If imbedLatLonStart > 0 Then
                 ' Adds 7, the length of "center=". The text up to "&amp" has %2C turned back into
@@ -350,10 +354,10 @@ Module Common
                 imbedLatLonStart = imbedLatLonStart + 7
 
                 Dim imbedLatLonEnd As Integer
-                imbedLatLonEnd = sLatLon.IndexOf("&amp", imbedLatLonStart)
+                imbedLatLonEnd = MapPage.IndexOf("&amp", imbedLatLonStart)
 
                 If imbedLatLonEnd > imbedLatLonStart Then
-                    sLatLon = sLatLon.Substring(imbedLatLonStart, imbedLatLonEnd - imbedLatLonStart).Replace("%2C", ",")
+                    sLatLon = MapPage.Substring(imbedLatLonStart, imbedLatLonEnd - imbedLatLonStart).Replace("%2C", ",")
                 End If
             End If
 
@@ -381,6 +385,7 @@ Module Common
                 sLatLon = dt.Rows(0)("Latitude") & "," & dt.Rows(0)("Longitude")
             Else
                 GoogleMapsURL = AppSettingsSupport.GoogleMaps_URL & "search/" & sLocation
+                Dim MapPage As String
                 Dim imbedLatLonStart As Integer
 
                 Using httpClient As New HttpClient() With {
@@ -389,20 +394,21 @@ Module Common
 
                     ' A timeout or HTTP failure throws, and the catch turns that into an empty
                     ' result with nothing cached.
-                    sLatLon = Await httpClient.GetStringAsync(New Uri(GoogleMapsURL))
+                    MapPage = Await httpClient.GetStringAsync(New Uri(GoogleMapsURL))
 
                 End Using
 
-                imbedLatLonStart = sLatLon.IndexOf("center=")
+                ' A page without the marker leaves the result empty, so nothing is cached.
+                imbedLatLonStart = MapPage.IndexOf("center=")
 
                 If imbedLatLonStart > 0 Then
                     imbedLatLonStart = imbedLatLonStart + 7
 
                     Dim imbedLatLonEnd As Integer
-                    imbedLatLonEnd = sLatLon.IndexOf("&amp", imbedLatLonStart)
+                    imbedLatLonEnd = MapPage.IndexOf("&amp", imbedLatLonStart)
 
                     If imbedLatLonEnd > imbedLatLonStart Then
-                        sLatLon = sLatLon.Substring(imbedLatLonStart, imbedLatLonEnd - imbedLatLonStart).Replace("%2C", ",")
+                        sLatLon = MapPage.Substring(imbedLatLonStart, imbedLatLonEnd - imbedLatLonStart).Replace("%2C", ",")
                     End If
                 End If
 

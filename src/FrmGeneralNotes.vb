@@ -127,10 +127,11 @@ Public Class FrmGeneralNotes
         '=========================================================================================================================================
         Try
             Dim BorderWidth As Single = 5
-            Dim borderPen As New Pen(ColorTranslator.FromWin32(BorderColour), BorderWidth)
-            ' The rectangle is inset by half the pen width so the whole 5-pixel line stays inside.
-            ' A 1260 by 862 client area gives a rectangle at (2.5, 2.5) sized 1255 by 857.
-            e.Graphics.DrawRectangle(borderPen, BorderWidth / 2, BorderWidth / 2, sender.ClientRectangle.Width - BorderWidth, sender.ClientRectangle.Height - BorderWidth)
+            Using borderPen As New Pen(ColorTranslator.FromWin32(BorderColour), BorderWidth)
+                ' The rectangle is inset by half the pen width so the whole 5-pixel line stays inside.
+                ' A 1260 by 862 client area gives a rectangle at (2.5, 2.5) sized 1255 by 857.
+                e.Graphics.DrawRectangle(borderPen, BorderWidth / 2, BorderWidth / 2, sender.ClientRectangle.Width - BorderWidth, sender.ClientRectangle.Height - BorderWidth)
+            End Using
         Catch ex As Exception
 
         End Try
@@ -449,6 +450,8 @@ Public Class FrmGeneralNotes
                        Title:=" Unable to Save")
             End If
         Catch ex As Exception
+            ' The mode is back to View only once the note has been saved.
+            If ActiveMode <> "View" Then MsgBox("The note could not be saved." & ControlChars.CrLf & ControlChars.CrLf & ex.Message, MsgBoxStyle.Exclamation, Title:=" Unable to Save")
         End Try
     End Sub
 
@@ -584,21 +587,25 @@ Public Class FrmGeneralNotes
 
     Private Sub TxtNote_LinkClicked(sender As Object, e As LinkClickedEventArgs) Handles txtNote.LinkClicked
         ' Mono cannot start a link by itself, so there the desktop's xdg-open opens it.
-        If Type.GetType("Mono.Runtime") Is Nothing Then
-            System.Diagnostics.Process.Start(e.LinkText)
-        Else
-            System.Diagnostics.Process.Start("xdg-open", e.LinkText)
-        End If
+        Try
+            If Type.GetType("Mono.Runtime") Is Nothing Then
+                System.Diagnostics.Process.Start(e.LinkText)
+            Else
+                System.Diagnostics.Process.Start("xdg-open", e.LinkText)
+            End If
+        Catch ex As Exception
+        End Try
     End Sub
 
     Private Sub LblFontColour_Click(sender As Object, e As EventArgs) Handles lblFontColour.Click
         Try
             Using ColorDlg As New ColorDialog()
-                ' On Cancel the previous fontColour is kept, and the block below still applies it
-                ' to the selection.
+                ' Cancel leaves the selection's colour as it is.
                 If (ColorDlg.ShowDialog() <> System.Windows.Forms.DialogResult.Cancel) Then
                     fontColour = ColorDlg.Color
                     lblFontColour.ForeColor = fontColour
+                Else
+                    Exit Sub
                 End If
             End Using
         Catch
@@ -641,9 +648,9 @@ Public Class FrmGeneralNotes
                     .SelectionColor = fontColour
                     .SelectionFont = New Font(fontName, fontSize, .Font.Style)
                 Else
-                    ' Only family and size come from the combo boxes. The style is taken from the
-                    ' control's Font, not from the current selection.
-                    .SelectionFont = New Font(fontName, fontSize, .Font.Style)
+                    ' Only family and size come from the combo boxes. The style is kept from the
+                    ' current selection, so bold or italic text stays so.
+                    .SelectionFont = New Font(fontName, fontSize, currentFont.Style)
                 End If
             End With
         Catch
@@ -658,7 +665,7 @@ Public Class FrmGeneralNotes
                 Dim currentFontColour As Color = txtNote.SelectionColor
 
                 ' Setting these combo boxes raises their SelectedIndexChanged handlers. Those call
-                ' SetNoteFont and reapply the font to the current selection.
+                ' SetNoteFont and reapply the font, with its own style, to the current selection.
                 cboFontFamily.Text = currentFont
                 cboFontSize.Text = currentFontSize
                 lblFontColour.ForeColor = currentFontColour
@@ -682,6 +689,11 @@ Public Class FrmGeneralNotes
 
     Private Sub BtnPrint_Click(sender As Object, e As EventArgs) Handles btnPrint.Click
         Try
+            ' Printing loads each note into the editors, so an open edit must be saved or cancelled first.
+            If ActiveMode <> "View" Then
+                MsgBox("Please Save or Cancel your changes before printing.", MsgBoxStyle.Information, Title:=" Active Edit")
+                Exit Sub
+            End If
             ' Printing replaces whatever the user had on the clipboard, since each note body is
             ' copied through it below.
             Clipboard.Clear()

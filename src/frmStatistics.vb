@@ -72,11 +72,12 @@ Public Class FrmStatistics
         Try
             Dim BorderSize As Single = 5
             Dim BrushWidth As Single = 5
-            Dim RectBrush As New Pen(System.Drawing.ColorTranslator.FromWin32(BorderColour), BrushWidth)
-            ' A pen stroke is centred on its path, so the rectangle is inset by half the pen
-            ' width. With width 5 it starts at 2.5 and is Width − 5 wide, so the stroke covers
-            ' pixels 0 to Width.
-            e.Graphics.DrawRectangle(RectBrush, BrushWidth / 2, BrushWidth / 2, sender.ClientRectangle.Width - BorderSize, sender.ClientRectangle.Height - BorderSize)
+            Using RectBrush As New Pen(System.Drawing.ColorTranslator.FromWin32(BorderColour), BrushWidth)
+                ' A pen stroke is centred on its path, so the rectangle is inset by half the pen
+                ' width. With width 5 it starts at 2.5 and is Width − 5 wide, so the stroke covers
+                ' pixels 0 to Width.
+                e.Graphics.DrawRectangle(RectBrush, BrushWidth / 2, BrushWidth / 2, sender.ClientRectangle.Width - BorderSize, sender.ClientRectangle.Height - BorderSize)
+            End Using
         Catch ex As Exception
         End Try
     End Sub
@@ -118,6 +119,8 @@ Public Class FrmStatistics
             Me.DtpToDate.Text = Me.Server.GetLatestContactDate
             Me.Show()
         Catch ex As Exception
+            ' The window was hidden above, so it is shown again even when the dates fail.
+            Me.Show()
         End Try
     End Sub
 

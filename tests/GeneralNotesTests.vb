@@ -133,9 +133,13 @@ Public Class GeneralNotesTests
                 Assert.Equal(FontStyle.Regular, Notes.txtNote.SelectionFont.Style)
             Next
 
+            ' A new size keeps the style, also when selecting the text sets the size box again.
             Notes.txtNote.Select(0, 5)
+            Notes.cmdBold.PerformClick()
             Notes.cboFontSize.SelectedItem = 12.0F
-            Assert.Equal(12.0F, Notes.txtNote.SelectionFont.Size)
+            Notes.txtNote.Select(7, 0)
+            Notes.txtNote.Select(0, 5)
+            Assert.Equal((12.0F, FontStyle.Bold), (Notes.txtNote.SelectionFont.Size, Notes.txtNote.SelectionFont.Style))
 
             Notes.CutMenuItem.PerformClick()
             Notes.txtNote.Select(Notes.txtNote.TextLength, 0)
@@ -154,6 +158,10 @@ Public Class GeneralNotesTests
             Notes.btnEdit.PerformClick()
             Notes.txtNote.Select(0, 4)
             Notes.cmdBold.PerformClick()
+            ' Print waits for the edit to be saved, and leaves it as it is.
+            Notes.btnPrint.PerformClick()
+            Assert.StartsWith("Please Save or Cancel", MessageBoxTexts.Single())
+            Assert.True(Notes.txtNote.SelectionFont.Bold)
             Notes.btnSave.PerformClick()
             For Each Row As DataGridViewRow In Notes.dgvGeneralNotes.Rows
                 Row.Selected = True

@@ -33,16 +33,17 @@ Public Class SettingsAndHelpersTests
     End Sub
 
     <Fact>
-    Public Sub ExportQuotesFieldsThatHoldTheDelimiterOrWhenAskedAndDoublesTheirQuotes()
+    Public Sub ExportQuotesFieldsThatHoldTheDelimiterOrALineBreakOrWhenAskedAndDoublesTheirQuotes()
         Dim Table As New DataTable
         Table.Columns.Add("Callsign")
         Table.Columns.Add("Name, Location")
         Table.Rows.Add("VK2ABC", "Bob ""Sparky"", Sydney")
+        Table.Rows.Add("W1AW", "Ann" & vbLf & "Newington")
         Table.Rows.Add("JA1AAA", "Taro")
         Dim ExportFile As String = Path.GetTempFileName()
 
         ExportDataTableToFile(Table, ExportFile, OpenFolderQuestion:=False)
-        Assert.Equal({"Callsign,""Name, Location""", "VK2ABC,""Bob """"Sparky"""", Sydney""", "JA1AAA,Taro"}, File.ReadAllLines(ExportFile))
+        Assert.Equal({"Callsign,""Name, Location""", "VK2ABC,""Bob """"Sparky"""", Sydney""", "W1AW,""Ann", "Newington""", "JA1AAA,Taro"}, File.ReadAllLines(ExportFile))
 
         ExportDataTableToFile(Table, ExportFile, IncludeHeadings:=False, DelimiterCharacter:=";", QuotedFields:=True, OpenFolderQuestion:=False)
         Assert.Equal("""JA1AAA"";""Taro""", File.ReadAllLines(ExportFile).Last())
@@ -61,7 +62,7 @@ Public Class SettingsAndHelpersTests
     End Sub
 
     <Fact>
-    Public Async Function LocationLookupReadsTheMapPageAndCachesTheAnswer() As Task
+    Public Async Function LocationLookupReadsTheMapPageAndCachesTheAnswerButNotAPageWithoutIt() As Task
         UseNewDatabase()
         Dim Probe As New TcpListener(IPAddress.Loopback, 0)
         Probe.Start()
@@ -74,21 +75,24 @@ Public Class SettingsAndHelpersTests
             Listener.Prefixes.Add(Prefix)
             Listener.Start()
             Dim Serve = Task.Run(Sub()
-                                     For Each Request As Integer In {1, 2}
+                                     For Each Request As Integer In {1, 2, 3, 4}
                                          Dim Context As HttpListenerContext = Listener.GetContext()
                                          Requests.Add(Context.Request.Url.AbsolutePath)
-                                         Dim Page As Byte() = Text.Encoding.UTF8.GetBytes("<a href=""/map?center=-33.86%2C151.2&amp;zoom=10"">")
+                                         Dim Page As Byte() = Text.Encoding.UTF8.GetBytes(If(Request > 2, "<p>No match, try again</p>", "<a href=""/map?center=-33.86%2C151.2&amp;zoom=10"">"))
                                          Context.Response.OutputStream.Write(Page, 0, Page.Length)
                                          Context.Response.Close()
                                      Next
                                  End Sub)
             Assert.Equal("-33.86,151.2", GetLatLonFromAddress("Sydney"))
             Assert.Equal("-33.86,151.2", Await GetLatLonFromLocation("Sydney NSW"))
+            Assert.Equal("", GetLatLonFromAddress("Nowhere"))
+            Assert.Equal("", Await GetLatLonFromLocation("Nowhere"))
             Await Serve
         End Using
 
-        Assert.Equal({"/search/Sydney", "/search/Sydney%20NSW"}, Requests)
+        Assert.Equal({"/search/Sydney", "/search/Sydney%20NSW", "/search/Nowhere", "/search/Nowhere"}, Requests)
         Assert.Equal("-33.86,151.2", Await GetLatLonFromLocation("Sydney NSW"))
+        Assert.Equal(0, Common.Server.GetMyLocationLatLon("Nowhere").Rows.Count)
     End Function
 
 End Class
