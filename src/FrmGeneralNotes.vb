@@ -38,7 +38,7 @@ Public Class FrmGeneralNotes
         End Set
     End Property
 
-    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmGeneralNotes_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             ' The form starts far off-screen so it is not seen at its designer size before Shown
             ' restores the saved bounds.
