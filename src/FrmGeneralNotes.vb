@@ -323,8 +323,8 @@ Public Class FrmGeneralNotes
             Else
                 txtSubject.Text = ""
                 txtNote.Text = ""
-                dtpNoteDate.Value = Now.ToString
-                dtpNoteTime.Value = Now.ToString
+                dtpNoteDate.Value = Now
+                dtpNoteTime.Value = Now
             End If
         Catch ex As Exception
 
@@ -382,8 +382,8 @@ Public Class FrmGeneralNotes
                 ActiveMode = "New"
                 txtSubject.Text = ""
                 txtNote.Text = ""
-                dtpNoteDate.Value = Now.ToString
-                dtpNoteTime.Value = Now.ToString
+                dtpNoteDate.Value = Now
+                dtpNoteTime.Value = Now
                 txtSubject.Focus()
             End If
         Catch ex As Exception
