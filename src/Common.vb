@@ -6,11 +6,11 @@ Imports System.Drawing.Color
 
 Module Common
 
-    Public ReadOnly MyGreenColur As Color = Color.FromArgb(&HFF70CC70)
+    Public ReadOnly MyGreenColour As Color = Color.FromArgb(&HFF70CC70)
     ''' <summary>
     ''' The same colour as a packed ARGB integer, for comparing with Color.ToArgb() values.
     ''' </summary>
-    Public ReadOnly MyGreen As Integer = MyGreenColur.ToArgb()
+    Public ReadOnly MyGreen As Integer = MyGreenColour.ToArgb()
 
     Public Server As Server
     Public Busy As Boolean = False
@@ -180,7 +180,7 @@ Module Common
             End If
 
             Dim sb As New StringBuilder()
-            Dim SqadDelimiter As String = IIf(QuotedFields, """", "")
+            Dim QuoteMark As String = IIf(QuotedFields, """", "")
             Dim s As String
             Dim HasDelimiter As Boolean
 
@@ -196,12 +196,12 @@ Module Common
                     ' example, He said "hi" becomes "He said ""hi""".
                     If (QuotedFields Or HasDelimiter) Then
                         s = s.Replace("""", """""")
-                        SqadDelimiter = """"
+                        QuoteMark = """"
                     Else
-                        SqadDelimiter = ""
+                        QuoteMark = ""
                     End If
 
-                    sb.Append(SqadDelimiter & s & SqadDelimiter & DelimiterCharacter)
+                    sb.Append(QuoteMark & s & QuoteMark & DelimiterCharacter)
 
                 Next
 
@@ -221,12 +221,12 @@ Module Common
 
                     If (QuotedFields Or HasDelimiter) Then
                         s = s.Replace("""", """""")
-                        SqadDelimiter = """"
+                        QuoteMark = """"
                     Else
-                        SqadDelimiter = ""
+                        QuoteMark = ""
                     End If
 
-                    sb.Append(SqadDelimiter & s & SqadDelimiter & DelimiterCharacter)
+                    sb.Append(QuoteMark & s & QuoteMark & DelimiterCharacter)
 
                 Next
 
