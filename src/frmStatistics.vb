@@ -71,12 +71,11 @@ Public Class FrmStatistics
     Private Sub PaintColouredBorderOnControl(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs, ByVal BorderColour As Integer)
         Try
             Dim BorderSize As Single = 5
-            Dim BrushWidth As Single = 5
-            Using RectBrush As New Pen(System.Drawing.ColorTranslator.FromWin32(BorderColour), BrushWidth)
+            Using BorderPen As New Pen(System.Drawing.ColorTranslator.FromWin32(BorderColour), BorderSize)
                 ' A pen stroke is centred on its path, so the rectangle is inset by half the pen
                 ' width. With width 5 it starts at 2.5 and is Width − 5 wide, so the stroke covers
                 ' pixels 0 to Width.
-                e.Graphics.DrawRectangle(RectBrush, BrushWidth / 2, BrushWidth / 2, sender.ClientRectangle.Width - BorderSize, sender.ClientRectangle.Height - BorderSize)
+                e.Graphics.DrawRectangle(BorderPen, BorderSize / 2, BorderSize / 2, sender.ClientRectangle.Width - BorderSize, sender.ClientRectangle.Height - BorderSize)
             End Using
         Catch ex As Exception
         End Try
@@ -164,12 +163,12 @@ Public Class FrmStatistics
     ''' Builds the summary sentence from distinct-value counts over the chosen range. Contacts are
     ''' counted as distinct PkID rows. Any failure returns the same text as an empty range.
     ''' </summary>
-    Private Function GetStaticsText() As String
+    Private Function GetStatisticsText() As String
         Try
             Dim sb As New System.Text.StringBuilder
             Dim FromDate As String = Me.dtpFromDate.Text
             Dim ToDate As String = Me.DtpToDate.Text
-            Dim ContactCount As Integer = Me.Server.GetDistinctValues("ContactLog", "PkID", FromDate, ToDate).rows.count
+            Dim ContactCount As Integer = Me.Server.GetDistinctValues("ContactLog", "PkID", FromDate, ToDate).Rows.Count
 
             Dim CountryCount As Integer
             Using dtStats As DataTable = Me.Server.GetDistinctValues("ContactLog", "FkCountryID", FromDate, ToDate)
@@ -560,8 +559,8 @@ Public Class FrmStatistics
     ''' Handles both pickers. Every change reruns the five summary queries plus the current chart's
     ''' query. Nothing checks that From is on or before To.
     ''' </summary>
-    Private Sub DtpFromDate_TextChanged(sender As Object, e As EventArgs) Handles dtpFromDate.ValueChanged, DtpToDate.ValueChanged
-        Me.LblStatistics.Text = GetStaticsText()
+    Private Sub DtpDates_ValueChanged(sender As Object, e As EventArgs) Handles dtpFromDate.ValueChanged, DtpToDate.ValueChanged
+        Me.LblStatistics.Text = GetStatisticsText()
         ShowChart(Me.ChartButton)
     End Sub
 End Class
